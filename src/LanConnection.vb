@@ -8,10 +8,9 @@ Public Class LanConnection
     Private MEnabled As Boolean = False
     Private MInternet_Connection As Boolean
     ''' <summary>
-    ''' Starts at 0, so a first reading of exactly 0 is not taken as a change and draws nothing
-    ''' until the level moves.
+    ''' Starts below every level, so the first reading, 0 included, is taken as a change and drawn.
     ''' </summary>
-    Private Old_Niveau As Integer = 0
+    Private Old_Niveau As Integer = Integer.MinValue
     ''' <summary>
     ''' The "--" start values make the first completed scan raise StatutChanged and AdaptaterChanged
     ''' as soon as a real value is read.

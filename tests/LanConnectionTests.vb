@@ -75,15 +75,17 @@ Public Class LanConnectionTests
     End Sub
 
     <Test>
-    Public Sub LastBssEntryDecidesAndEachBandIncludesItsUpperBound()
+    Public Sub LastBssEntryDecidesFromTheFirstReadingAndBandsIncludeTheirBounds()
         Dim Y As Color = Lan.ColorEnabled, N As Color = Lan.ColorDisabled
-        WiFi("lo;Connected;Other;90", "lo;Connected;HomeNet;20")
+        WiFi("lo;Connected;Other;90", "lo;Connected;HomeNet;0")
         Lan.Scan = True
         Assert.That(WaitFor(Lit({Y, N, N, N, N})))
         Assert.That(Lan.LanName, [Is].EqualTo("HomeNet"))
 
         WiFi("lo;Connected;HomeNet;21")
         Assert.That(WaitFor(Lit({Y, Y, N, N, N})))
+        WiFi("lo;Connected;HomeNet;20")
+        Assert.That(WaitFor(Lit({Y, N, N, N, N})))
     End Sub
 
     <Test>
