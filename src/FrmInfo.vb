@@ -65,6 +65,13 @@ Public Class FrmInfo
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' However the form is closed, monitoring stops.
+    ''' </summary>
+    Private Sub FrmInfo_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        monitor.StopMonitoring()
+    End Sub
+
     Private Sub FrmInfo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Label_SSDI.Text = MSSID
         Label_Statut.Text = MStatut

@@ -18,13 +18,15 @@ Public Class LanConnection
     Private Old_Statut As String = "--"
     Private Old_Adaptater As String = "--"
     Private Old_InternetConnection As Boolean = False
+    Private Old_LanName As String = ""
     Private Pos_Ether As Integer = 0
     Private MLanName As String = ""
     Private MLanAdaptater As String = ""
     ''' <summary>
-    ''' One WlanClient is created with the control and reused by every scan.
+    ''' One WlanClient is opened by the first scan that reaches the WLAN service and reused by every
+    ''' later scan. While the service is not running, each scan tries again and goes on as without Wi-Fi.
     ''' </summary>
-    Private ReadOnly Client As WlanClient = New WlanClient()
+    Private Client As WlanClient
     Private _EnableClickInfo As Boolean = True
     Private MStatut As String = ""
     Private _ColorEnabled As Color = Color.FromArgb(0, 192, 0)
@@ -68,6 +70,10 @@ Public Class LanConnection
                 RaiseEvent StatutChanged(MStatut)
                 RaiseEvent AdaptaterChanged(MLanAdaptater)
                 PictureBox_NotConnected.Visible = False
+                ' Back to the start values, so the next scan draws the level and raises the events again.
+                Old_Niveau = Integer.MinValue
+                Old_Statut = "--"
+                Old_Adaptater = "--"
             Else
                 ' The picture is shown only while scanning; its image is chosen by the level in
                 ' RunWorkerCompleted.
@@ -235,17 +241,20 @@ Public Class LanConnection
         If MEnabled Then
             Dim Connected As Boolean = False
             Try
+                If Client Is Nothing Then Client = New WlanClient()
                 For Each wlanIface As WlanClient.WlanInterface In Client.Interfaces
                     If wlanIface.InterfaceState = Wlan.WlanInterfaceState.Connected Then
                         Connected = True
                         MLanAdaptater = wlanIface.NetworkInterface.Description
 
                         For Each network As Wlan.WlanBssEntry In wlanIface.GetNetworkBssList()
-                            ' Every BSS entry overwrites Niveau and MLanName, so the last entry in
-                            ' the list decides the bars and the name. An empty list leaves both at
-                            ' their previous values.
-                            Niveau = network.linkQuality
-                            MLanName = GetStringForSSID(network.dot11Ssid)
+                            ' Only the entries of the connected network set Niveau and MLanName, so
+                            ' the last of them decides the bars. No such entry leaves both at their
+                            ' previous values.
+                            If GetStringForSSID(network.dot11Ssid) = GetStringForSSID(wlanIface.CurrentConnection.wlanAssociationAttributes.dot11Ssid) Then
+                                Niveau = network.linkQuality
+                                MLanName = GetStringForSSID(network.dot11Ssid)
+                            End If
                         Next
                     End If
                     ' This runs for every interface, connected or not. With several adapters,
@@ -363,6 +372,8 @@ Public Class LanConnection
     End Sub
 
     Private Sub BackgroundWorker_Lan_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker_Lan.RunWorkerCompleted
+        ' Dispose does not stop a running scan; one that ends after Scan was turned off is dropped.
+        If MEnabled = False Then Exit Sub
 
         If Old_Statut <> MStatut Then
             Old_Statut = MStatut
@@ -379,11 +390,12 @@ Public Class LanConnection
             RaiseEvent InternetConnectionChanged(MInternet_Connection)
         End If
 
-        ' Layout and bar colours are rebuilt only when the level changes. LANChanged is tied to
-        ' the level too, so a new network name at the same level raises no event.
-        If Old_Niveau <> Niveau Then
+        ' Layout and bar colours are rebuilt, and LANChanged raised, when the level or the network
+        ' name changes.
+        If Old_Niveau <> Niveau OrElse Old_LanName <> MLanName Then
             RaiseEvent LANChanged(MLanName)
             Old_Niveau = Niveau
+            Old_LanName = MLanName
 
             ' Spans and picture position are first restored to the staircase layout: bar n spans n
             ' columns, and the picture sits in the lower right 2 x 2 cells. The -1 and -2 branches

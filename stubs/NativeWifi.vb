@@ -2,8 +2,9 @@
 ' machine lacks. It reads the Wi-Fi state from the text file named by the environment variable
 ' WLAN_STATE_FILE, anew at each read of Interfaces, one line per BSS entry:
 ' "interface;state;ssid;quality", where interface is the Name of one of this machine's network
-' interfaces. "eth0;Disconnected" is an interface with no BSS entry. No variable or no file: no
-' Wi-Fi interface.
+' interfaces. "eth0;Connected;ssid" names the network the interface is connected to, and
+' "eth0;Disconnected" is an interface with no BSS entry. No file: no Wi-Fi interface. No variable:
+' the WLAN service is not running, and New WlanClient throws as it does then.
 Imports System.IO
 Imports System.Net.NetworkInformation
 Imports System.Text
@@ -33,9 +34,33 @@ Namespace Global.NativeWifi
             Public linkQuality As Integer
         End Structure
 
+        Public Structure WlanAssociationAttributes
+            Public dot11Ssid As Dot11Ssid
+        End Structure
+
+        Public Structure WlanConnectionAttributes
+            Public wlanAssociationAttributes As WlanAssociationAttributes
+        End Structure
+
+        ''' <summary>
+        ''' The name in a fixed 32-byte buffer, as the service hands it.
+        ''' </summary>
+        Friend Shared Function ToSsid(Name As String) As Dot11Ssid
+            Dim Bytes() As Byte = Encoding.UTF8.GetBytes(Name)
+            Dim Ssid As New Dot11Ssid With {.SSID = New Byte(31) {}, .SSIDLength = Math.Min(Bytes.Length, 32)}
+            Array.Copy(Bytes, Ssid.SSID, Ssid.SSIDLength)
+            Return Ssid
+        End Function
+
     End Class
 
     Public Class WlanClient
+
+        Public Sub New()
+            If Environment.GetEnvironmentVariable("WLAN_STATE_FILE") Is Nothing Then
+                Throw New ComponentModel.Win32Exception(1062, "The WLAN service has not been started.")
+            End If
+        End Sub
 
         Public ReadOnly Property Interfaces As WlanInterface()
             Get
@@ -55,14 +80,11 @@ Namespace Global.NativeWifi
                         Found.Add(Iface)
                     End If
 
-                    If Fields.Length >= 4 Then
-                        ' The SSID sits in a fixed 32-byte buffer, as the service hands it.
-                        Dim Name() As Byte = Encoding.UTF8.GetBytes(Fields(2))
-                        Dim Entry As New Wlan.WlanBssEntry With {.linkQuality = Integer.Parse(Fields(3))}
-                        Entry.dot11Ssid.SSID = New Byte(31) {}
-                        Entry.dot11Ssid.SSIDLength = Math.Min(Name.Length, 32)
-                        Array.Copy(Name, Entry.dot11Ssid.SSID, Entry.dot11Ssid.SSIDLength)
-                        Iface.BssList.Add(Entry)
+                    If Fields.Length = 3 Then
+                        Iface.CurrentConnection = New Wlan.WlanConnectionAttributes With {
+                            .wlanAssociationAttributes = New Wlan.WlanAssociationAttributes With {.dot11Ssid = Wlan.ToSsid(Fields(2))}}
+                    ElseIf Fields.Length >= 4 Then
+                        Iface.BssList.Add(New Wlan.WlanBssEntry With {.dot11Ssid = Wlan.ToSsid(Fields(2)), .linkQuality = Integer.Parse(Fields(3))})
                     End If
                 Next
                 Return Found.ToArray()
@@ -73,6 +95,7 @@ Namespace Global.NativeWifi
             Friend ReadOnly BssList As New List(Of Wlan.WlanBssEntry)
             Public Property NetworkInterface As NetworkInterface
             Public Property InterfaceState As Wlan.WlanInterfaceState
+            Public Property CurrentConnection As Wlan.WlanConnectionAttributes
 
             Public Function GetNetworkBssList() As Wlan.WlanBssEntry()
                 Return BssList.ToArray()

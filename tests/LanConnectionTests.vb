@@ -62,7 +62,7 @@ Public Class LanConnectionTests
     <Test>
     Public Sub WiFiConnectedLightsBarsByQualityAndRaisesEachChangeOnce()
         Dim Y As Color = Lan.ColorEnabled, N As Color = Lan.ColorDisabled
-        WiFi("lo;Connected;HomeNet;55")
+        WiFi("lo;Connected;HomeNet", "lo;Connected;HomeNet;55")
         Lan.Scan = True
 
         Assert.That(WaitFor(Lit({Y, Y, Y, N, N})))
@@ -75,16 +75,16 @@ Public Class LanConnectionTests
     End Sub
 
     <Test>
-    Public Sub LastBssEntryDecidesFromTheFirstReadingAndBandsIncludeTheirBounds()
+    Public Sub ConnectedNetworkDecidesFromTheFirstReadingAndBandsIncludeTheirBounds()
         Dim Y As Color = Lan.ColorEnabled, N As Color = Lan.ColorDisabled
-        WiFi("lo;Connected;Other;90", "lo;Connected;HomeNet;0")
+        WiFi("lo;Connected;HomeNet", "lo;Connected;HomeNet;0", "lo;Connected;Other;90")
         Lan.Scan = True
         Assert.That(WaitFor(Lit({Y, N, N, N, N})))
         Assert.That(Lan.LanName, [Is].EqualTo("HomeNet"))
 
-        WiFi("lo;Connected;HomeNet;21")
+        WiFi("lo;Connected;HomeNet", "lo;Connected;HomeNet;21")
         Assert.That(WaitFor(Lit({Y, Y, N, N, N})))
-        WiFi("lo;Connected;HomeNet;20")
+        WiFi("lo;Connected;HomeNet", "lo;Connected;HomeNet;20")
         Assert.That(WaitFor(Lit({Y, N, N, N, N})))
     End Sub
 
@@ -100,6 +100,13 @@ Public Class LanConnectionTests
         For Each NextBar As Integer In {2, 3, 4, 5, 1}
             Assert.That(WaitFor(Function() OnlyBar(Lan.ColorEnabled) = NextBar, 3), "bar " & NextBar)
         Next
+
+        ' Without the WLAN service a control is still made and falls back to the wired state.
+        Environment.SetEnvironmentVariable("WLAN_STATE_FILE", Nothing)
+        Dim NoService As New LanConnection()
+        Host.Controls.Add(NoService)
+        NoService.Scan = True
+        Assert.That(WaitFor(Function() NoService.LanName = "Lan Connection..."))
     End Sub
 
     <Test, Category("NoNetwork")>
@@ -114,8 +121,9 @@ Public Class LanConnectionTests
     End Sub
 
     <Test>
-    Public Sub ScanOffBlanksTheControlOnceAndStopsScanning()
-        WiFi("lo;Connected;HomeNet;55")
+    Public Sub ScanOffBlanksTheControlOnceAndStopsScanningTillTurnedOnAgain()
+        Dim Y As Color = Lan.ColorEnabled, N As Color = Lan.ColorDisabled
+        WiFi("lo;Connected;HomeNet", "lo;Connected;HomeNet;55")
         Lan.Scan = True
         Assert.That(WaitFor(Function() Events.Contains("LANChanged: HomeNet")))
         Events.Clear()
@@ -126,6 +134,11 @@ Public Class LanConnectionTests
         Assert.That(Child(Lan, "PictureBox_NotConnected").Visible, [Is].False)
         Pump(2)
         Assert.That(Events, [Is].EqualTo({"LANChanged: --", "StatutChanged: --", "AdaptaterChanged: --"}))
+
+        Events.Clear()
+        Lan.Scan = True
+        Assert.That(WaitFor(Lit({Y, Y, Y, N, N})))
+        Assert.That(Events, [Is].EqualTo({"StatutChanged: Connected", "AdaptaterChanged: lo", "LANChanged: HomeNet"}))
     End Sub
 
     <Test>
@@ -144,7 +157,7 @@ Public Class LanConnectionTests
         Lan.TextColorHeading = Color.Yellow
         Lan.BackColorMain = Color.Azure
         Lan.BackColorSeparator = Color.Red
-        WiFi("lo;Connected;HomeNet;55")
+        WiFi("lo;Connected;HomeNet", "lo;Connected;HomeNet;55")
 
         WhenDialogOpen(Look)
         Click(Child(Lan, "Panel1"))
