@@ -246,12 +246,13 @@ Public Class LanConnection
                     If wlanIface.InterfaceState = Wlan.WlanInterfaceState.Connected Then
                         Connected = True
                         MLanAdaptater = wlanIface.NetworkInterface.Description
+                        Dim ConnectedSsid As String = GetStringForSSID(wlanIface.CurrentConnection.wlanAssociationAttributes.dot11Ssid)
 
                         For Each network As Wlan.WlanBssEntry In wlanIface.GetNetworkBssList()
                             ' Only the entries of the connected network set Niveau and MLanName, so
                             ' the last of them decides the bars. No such entry leaves both at their
                             ' previous values.
-                            If GetStringForSSID(network.dot11Ssid) = GetStringForSSID(wlanIface.CurrentConnection.wlanAssociationAttributes.dot11Ssid) Then
+                            If GetStringForSSID(network.dot11Ssid) = ConnectedSsid Then
                                 Niveau = network.linkQuality
                                 MLanName = GetStringForSSID(network.dot11Ssid)
                             End If
