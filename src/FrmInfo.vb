@@ -1,5 +1,4 @@
 Imports Echevil
-Imports ManagedWifi
 Imports Microsoft
 
 Public Class FrmInfo
