@@ -36,7 +36,7 @@ Partial Class FrmInfo
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.Label_SSDI = New System.Windows.Forms.Label()
+        Me.Label_SSID = New System.Windows.Forms.Label()
         Me.Label_Statut = New System.Windows.Forms.Label()
         Me.Label_Down = New System.Windows.Forms.Label()
         Me.Label_Up = New System.Windows.Forms.Label()
@@ -69,7 +69,7 @@ Partial Class FrmInfo
         Me.TableLayoutPanel_Main.Controls.Add(Me.Label1, 1, 6)
         Me.TableLayoutPanel_Main.Controls.Add(Me.Label2, 1, 8)
         Me.TableLayoutPanel_Main.Controls.Add(Me.Label3, 1, 9)
-        Me.TableLayoutPanel_Main.Controls.Add(Me.Label_SSDI, 3, 5)
+        Me.TableLayoutPanel_Main.Controls.Add(Me.Label_SSID, 3, 5)
         Me.TableLayoutPanel_Main.Controls.Add(Me.Label_Statut, 3, 6)
         Me.TableLayoutPanel_Main.Controls.Add(Me.Label_Down, 3, 8)
         Me.TableLayoutPanel_Main.Controls.Add(Me.Label_Up, 3, 9)
@@ -224,18 +224,18 @@ Partial Class FrmInfo
         Me.Label3.Text = "Upload"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Label_SSDI
+        'Label_SSID
         '
-        Me.Label_SSDI.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label_SSDI.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Label_SSDI.Font = New System.Drawing.Font("Segoe UI Light", 9.0!)
-        Me.Label_SSDI.Location = New System.Drawing.Point(245, 85)
-        Me.Label_SSDI.Margin = New System.Windows.Forms.Padding(3)
-        Me.Label_SSDI.Name = "Label_SSDI"
-        Me.Label_SSDI.Size = New System.Drawing.Size(252, 35)
-        Me.Label_SSDI.TabIndex = 26
-        Me.Label_SSDI.Text = "--"
-        Me.Label_SSDI.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label_SSID.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label_SSID.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Label_SSID.Font = New System.Drawing.Font("Segoe UI Light", 9.0!)
+        Me.Label_SSID.Location = New System.Drawing.Point(245, 85)
+        Me.Label_SSID.Margin = New System.Windows.Forms.Padding(3)
+        Me.Label_SSID.Name = "Label_SSID"
+        Me.Label_SSID.Size = New System.Drawing.Size(252, 35)
+        Me.Label_SSID.TabIndex = 26
+        Me.Label_SSID.Text = "--"
+        Me.Label_SSID.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label_Statut
         '
@@ -349,7 +349,7 @@ Partial Class FrmInfo
     Friend WithEvents Label1 As Label
     Friend WithEvents Label2 As Label
     Friend WithEvents Label3 As Label
-    Friend WithEvents Label_SSDI As Label
+    Friend WithEvents Label_SSID As Label
     Friend WithEvents Label_Statut As Label
     Friend WithEvents Label_Down As Label
     Friend WithEvents Label_Up As Label

@@ -72,7 +72,7 @@ Public Class FrmInfo
     End Sub
 
     Private Sub FrmInfo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Label_SSDI.Text = MSSID
+        Label_SSID.Text = MSSID
         Label_Statut.Text = MStatut
         Label_Adaptater.Text = MAdaptater
 
@@ -111,7 +111,7 @@ Public Class FrmInfo
         Label_Up.Text = Format(ada.UploadSpeedKbps, "# ##0.00") & " kbps"
     End Sub
 
-    Private Sub FrmParametre_HandleCreated(sender As Object, e As EventArgs) Handles Me.HandleCreated
+    Private Sub FrmInfo_HandleCreated(sender As Object, e As EventArgs) Handles Me.HandleCreated
 
         ' Colours the caller never set stay Color.Empty.
         Panel4.BackColor = MBackColorHeading

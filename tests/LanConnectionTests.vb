@@ -147,7 +147,7 @@ Public Class LanConnectionTests
         Dim Look As Action(Of Form) =
             Sub(Dialog)
                 If Dialog Is Nothing Then Return
-                Opened.Add(String.Join("|", Child(Dialog, "Label_SSDI").Text, Child(Dialog, "Label_Statut").Text,
+                Opened.Add(String.Join("|", Child(Dialog, "Label_SSID").Text, Child(Dialog, "Label_Statut").Text,
                     Child(Dialog, "Label_Adaptater").Text, Child(Dialog, "Label_Main_Titre").BackColor.Name,
                     Child(Dialog, "Label_Main_Titre").ForeColor.Name, Child(Dialog, "TableLayoutPanel_Main").BackColor.Name,
                     Child(Dialog, "Panel5").BackColor.Name))
