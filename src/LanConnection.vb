@@ -297,16 +297,9 @@ Public Class LanConnection
     End Sub
 
     Private Function CheckForInternetConnection() As Boolean
-        Dim MyConnect As Boolean
         ' IsAvailable only tells that some network connection is up, not that the internet can be
         ' reached. Any active non-Wi-Fi adapter therefore gives the -2 state.
-        If My.Computer.Network.IsAvailable Then
-            MyConnect = True
-        Else
-            MyConnect = False
-        End If
-
-        Return MyConnect
+        Return My.Computer.Network.IsAvailable
     End Function
 
     Private Sub Timer_Lan_Tick(sender As Object, e As EventArgs) Handles Timer_Lan.Tick
@@ -322,8 +315,6 @@ Public Class LanConnection
             Panel2.BackColor = ColorDisabled
             Panel3.BackColor = ColorDisabled
             Panel4.BackColor = ColorDisabled
-            Panel5.BackColor = ColorDisabled
-
             Panel5.BackColor = ColorDisabled
             PictureBox_NotConnected.Visible = False
             MLanName = "--"
