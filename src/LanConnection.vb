@@ -254,7 +254,7 @@ Public Class LanConnection
                             ' previous values.
                             If GetStringForSSID(network.dot11Ssid) = ConnectedSsid Then
                                 Niveau = network.linkQuality
-                                MLanName = GetStringForSSID(network.dot11Ssid)
+                                MLanName = ConnectedSsid
                             End If
                         Next
                     End If
